@@ -1,0 +1,113 @@
+Imports System
+Imports System.Windows.Forms
+Imports Microsoft.VisualBasic
+Partial Public Class Form1
+
+    Dim tima As Date
+    Dim timb As Date
+
+    Public Sub New()
+        MyBase.New()
+
+        '這個呼叫是 Windows Form 設計工具所必需的。
+        InitializeComponent()
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim ax(0) As String
+        Dim bx(0) As String
+        ReDim ax(3)
+        ReDim bx(3)
+        Dim n, m, m1 As Byte
+        Dim xxx As String
+        xxx = CStr(a1.Text)
+        Dim a3 As String
+        a3 = a2.Text
+        If a3 = "" Then
+            ans.Text = ans.Text & "請輸入數字" & vbCrLf
+        ElseIf xxx = "" Then
+            ans.Text = ans.Text & "請按 開始遊戲" & vbCrLf
+        ElseIf Len(a3) >= 5 Then
+            ans.Text = ans.Text & "輸入數字過多" & vbCrLf
+        ElseIf Len(a3) <= 3 Then
+            ans.Text = ans.Text & "數入字數過少" & vbCrLf
+        Else
+            ' numbe holds the tries left. It is lowered before judging, so a miss that brings it
+            ' to 0 ends the round.
+            m1 = CByte(numbe.Text)
+            numbe.Text = CStr(m1 - 1)
+            For m = 0 To 3
+                ax(m) = Mid(CStr(xxx), m + 1, 1)
+            Next
+            For m = 0 To 3
+                bx(m) = Mid(a3, m + 1, 1)
+            Next
+            For m = 0 To 3
+                If ax(m) = bx(m) Then
+                    bx(m) = "A"
+                End If
+            Next
+            ' Runs after the exact-match pass, so positions already turned into "A" cannot match
+            ' again. Unmatched digits stay as typed: answer 1234, guess 1325 gives "A B B 5".
+            For m = 0 To 3
+                For n = 0 To 3
+                    If ax(m) = bx(n) Then
+                        bx(n) = "B"
+                    End If
+                Next
+            Next
+            ans.Text = ans.Text & bx(0) & " " & bx(1) & " " & bx(2) & " " & bx(3) & vbCrLf
+            If bx(0) = "A" And bx(1) = "A" And bx(2) = "A" And bx(3) = "A" Then
+                ans.Text = ans.Text & "恭喜你猜對了" & vbCrLf & "數字答案是" & xxx & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
+                ' Clearing the secret forces a new round before the next guess is accepted.
+                numbe.Text = CStr(5)
+                a2.Text = ""
+                a1.Text = ""
+            Else
+                If CDbl(numbe.Text) = 0 Then
+                    ans.Text = ans.Text & "喔喔！！" & vbCrLf & "都沒猜中！輸了喔！" & vbCrLf & "數字答案是" & xxx & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
+                    numbe.Text = CStr(5)
+                    a2.Text = ""
+                    a1.Text = ""
+                Else
+
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
+        Dim j, k, z As Byte
+        Dim h As Byte = 1
+        Dim y(0) As String
+        ' Redraws until all four digits differ.
+        While (h = 1)
+            Randomize()
+            ' Rnd is in [0,1), so Fix yields 1000 to 9998: always four digits, never a leading
+            ' zero.
+            a1.Text = CStr(Fix((Rnd() * 8999) + 1000))
+            ReDim y(3)
+            For j = 0 To 3
+                y(j) = Mid(a1.Text, j + 1, 1)
+            Next
+            If y(0) <> y(1) And y(0) <> y(2) And y(0) <> y(3) And y(1) <> y(2) And y(1) <> y(3) And y(2) <> y(3) Then
+                h = 2
+            Else
+                h = 1
+            End If
+        End While
+        a2.Text = ""
+        ans.Text = "開始遊戲，現在時間：" & CStr(TimeOfDay) & vbCrLf
+        ' Start time for the elapsed seconds reported on a win or a loss.
+        tima = TimeOfDay
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        a1.Text = ""
+        a2.Text = ""
+        numbe.Text = CStr(5)
+        ans.Text = ""
+    End Sub
+
+End Class
