@@ -17,7 +17,7 @@ Public Class Form1Tests
     End Function
 
     Private Sub Click(name As String)
-        CType(f.Controls(name), Button).PerformClick()
+        CType(Box(name), Button).PerformClick()
     End Sub
 
     Private Sub Guess(digits As String)
