@@ -32,6 +32,8 @@ Partial Public Class Form1
             ans.Text = ans.Text & "輸入數字過多" & vbCrLf
         ElseIf Len(a3) <= 3 Then
             ans.Text = ans.Text & "數入字數過少" & vbCrLf
+        ElseIf Not a3 Like "####" Then
+            ans.Text = ans.Text & "請輸入數字" & vbCrLf
         Else
             ' numbe holds the tries left. It is lowered before judging, so a miss that brings it
             ' to 0 ends the round.
@@ -49,11 +51,13 @@ Partial Public Class Form1
                 End If
             Next
             ' Runs after the exact-match pass, so positions already turned into "A" cannot match
-            ' again. Unmatched digits stay as typed: answer 1234, guess 1325 gives "A B B 5".
+            ' again, and each answer digit left over marks at most one guessed digit "B".
+            ' Unmatched digits stay as typed: answer 1234, guess 1325 gives "A B B 5".
             For m = 0 To 3
                 For n = 0 To 3
-                    If ax(m) = bx(n) Then
+                    If bx(m) <> "A" And ax(m) = bx(n) Then
                         bx(n) = "B"
+                        Exit For
                     End If
                 Next
             Next
@@ -98,6 +102,7 @@ Partial Public Class Form1
             End If
         End While
         a2.Text = ""
+        numbe.Text = CStr(5)
         ans.Text = "開始遊戲，現在時間：" & CStr(TimeOfDay) & vbCrLf
         ' Start time for the elapsed seconds reported on a win or a loss.
         tima = TimeOfDay

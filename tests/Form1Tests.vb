@@ -40,6 +40,9 @@ Public Class Form1Tests
         Assert.Matches("^[1-9][0-9]{3}$", secret)
         Assert.Equal(4, secret.Distinct().Count())
         Assert.StartsWith("開始遊戲，現在時間：", Box("ans").Text)
+        Guess(StrReverse(secret))
+        Click("button2")
+        Assert.Equal("5", Box("numbe").Text)
     End Sub
 
     <Fact>
@@ -49,6 +52,8 @@ Public Class Form1Tests
         Guess(s(0) & s(2) & s(1) & s(3))
         Assert.EndsWith("A B B A" & vbCrLf, Box("ans").Text)
         Assert.Equal("4", Box("numbe").Text)
+        Guess(s(0) & s(0) & s(1) & s(1))
+        Assert.EndsWith("A " & s(0) & " B " & s(1) & vbCrLf, Box("ans").Text)
         Guess(s)
         Assert.Contains("A A A A" & vbCrLf & "恭喜你猜對了" & vbCrLf & "數字答案是" & s, Box("ans").Text)
         Assert.Equal("5", Box("numbe").Text)
