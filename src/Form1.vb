@@ -15,39 +15,39 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim ax(0) As String
-        Dim bx(0) As String
-        ReDim ax(3)
-        ReDim bx(3)
-        Dim n, m, m1 As Byte
-        Dim xxx As String
-        xxx = CStr(a1.Text)
-        Dim a3 As String
-        a3 = a2.Text
-        If a3 = "" Then
+        Dim secretDigits(0) As String
+        Dim guessDigits(0) As String
+        ReDim secretDigits(3)
+        ReDim guessDigits(3)
+        Dim n, m, triesLeft As Byte
+        Dim secret As String
+        secret = CStr(a1.Text)
+        Dim guess As String
+        guess = a2.Text
+        If guess = "" Then
             ans.Text = ans.Text & "請輸入數字" & vbCrLf
-        ElseIf xxx = "" Then
+        ElseIf secret = "" Then
             ans.Text = ans.Text & "請按 開始遊戲" & vbCrLf
-        ElseIf Len(a3) >= 5 Then
+        ElseIf Len(guess) >= 5 Then
             ans.Text = ans.Text & "輸入數字過多" & vbCrLf
-        ElseIf Len(a3) <= 3 Then
+        ElseIf Len(guess) <= 3 Then
             ans.Text = ans.Text & "數入字數過少" & vbCrLf
-        ElseIf Not a3 Like "####" Then
+        ElseIf Not guess Like "####" Then
             ans.Text = ans.Text & "請輸入數字" & vbCrLf
         Else
             ' numbe holds the tries left. It is lowered before judging, so a miss that brings it
             ' to 0 ends the round.
-            m1 = CByte(numbe.Text)
-            numbe.Text = CStr(m1 - 1)
+            triesLeft = CByte(numbe.Text)
+            numbe.Text = CStr(triesLeft - 1)
             For m = 0 To 3
-                ax(m) = Mid(CStr(xxx), m + 1, 1)
+                secretDigits(m) = Mid(CStr(secret), m + 1, 1)
             Next
             For m = 0 To 3
-                bx(m) = Mid(a3, m + 1, 1)
+                guessDigits(m) = Mid(guess, m + 1, 1)
             Next
             For m = 0 To 3
-                If ax(m) = bx(m) Then
-                    bx(m) = "A"
+                If secretDigits(m) = guessDigits(m) Then
+                    guessDigits(m) = "A"
                 End If
             Next
             ' Runs after the exact-match pass, so positions already turned into "A" cannot match
@@ -55,22 +55,22 @@ Partial Public Class Form1
             ' Unmatched digits stay as typed: answer 1234, guess 1325 gives "A B B 5".
             For m = 0 To 3
                 For n = 0 To 3
-                    If bx(m) <> "A" And ax(m) = bx(n) Then
-                        bx(n) = "B"
+                    If guessDigits(m) <> "A" And secretDigits(m) = guessDigits(n) Then
+                        guessDigits(n) = "B"
                         Exit For
                     End If
                 Next
             Next
-            ans.Text = ans.Text & bx(0) & " " & bx(1) & " " & bx(2) & " " & bx(3) & vbCrLf
-            If bx(0) = "A" And bx(1) = "A" And bx(2) = "A" And bx(3) = "A" Then
-                ans.Text = ans.Text & "恭喜你猜對了" & vbCrLf & "數字答案是" & xxx & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
+            ans.Text = ans.Text & guessDigits(0) & " " & guessDigits(1) & " " & guessDigits(2) & " " & guessDigits(3) & vbCrLf
+            If guessDigits(0) = "A" And guessDigits(1) = "A" And guessDigits(2) = "A" And guessDigits(3) = "A" Then
+                ans.Text = ans.Text & "恭喜你猜對了" & vbCrLf & "數字答案是" & secret & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
                 ' Clearing the secret forces a new round before the next guess is accepted.
                 numbe.Text = CStr(5)
                 a2.Text = ""
                 a1.Text = ""
             Else
                 If CDbl(numbe.Text) = 0 Then
-                    ans.Text = ans.Text & "喔喔！！" & vbCrLf & "都沒猜中！輸了喔！" & vbCrLf & "數字答案是" & xxx & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
+                    ans.Text = ans.Text & "喔喔！！" & vbCrLf & "都沒猜中！輸了喔！" & vbCrLf & "數字答案是" & secret & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
                     numbe.Text = CStr(5)
                     a2.Text = ""
                     a1.Text = ""
