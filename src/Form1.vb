@@ -83,22 +83,22 @@ Partial Public Class Form1
 
     Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
         Dim j, k, z As Byte
-        Dim h As Byte = 1
-        Dim y(0) As String
+        Dim redraw As Byte = 1
+        Dim digits(0) As String
         ' Redraws until all four digits differ.
-        While (h = 1)
+        While (redraw = 1)
             Randomize()
             ' Rnd is in [0,1), so Fix yields 1000 to 9998: always four digits, never a leading
             ' zero.
             a1.Text = CStr(Fix((Rnd() * 8999) + 1000))
-            ReDim y(3)
+            ReDim digits(3)
             For j = 0 To 3
-                y(j) = Mid(a1.Text, j + 1, 1)
+                digits(j) = Mid(a1.Text, j + 1, 1)
             Next
-            If y(0) <> y(1) And y(0) <> y(2) And y(0) <> y(3) And y(1) <> y(2) And y(1) <> y(3) And y(2) <> y(3) Then
-                h = 2
+            If digits(0) <> digits(1) And digits(0) <> digits(2) And digits(0) <> digits(3) And digits(1) <> digits(2) And digits(1) <> digits(3) And digits(2) <> digits(3) Then
+                redraw = 2
             Else
-                h = 1
+                redraw = 1
             End If
         End While
         a2.Text = ""
