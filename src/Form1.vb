@@ -15,13 +15,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim secretDigits(0) As String
-        Dim guessDigits(0) As String
-        ReDim secretDigits(3)
-        ReDim guessDigits(3)
+        Dim secretDigits(3) As String
+        Dim guessDigits(3) As String
         Dim n, m, triesLeft As Byte
         Dim secret As String
-        secret = CStr(a1.Text)
+        secret = a1.Text
         Dim guess As String
         guess = a2.Text
         If guess = "" Then
@@ -40,7 +38,7 @@ Partial Public Class Form1
             triesLeft = CByte(numbe.Text)
             numbe.Text = CStr(triesLeft - 1)
             For m = 0 To 3
-                secretDigits(m) = Mid(CStr(secret), m + 1, 1)
+                secretDigits(m) = Mid(secret, m + 1, 1)
             Next
             For m = 0 To 3
                 guessDigits(m) = Mid(guess, m + 1, 1)
@@ -65,33 +63,30 @@ Partial Public Class Form1
             If guessDigits(0) = "A" And guessDigits(1) = "A" And guessDigits(2) = "A" And guessDigits(3) = "A" Then
                 ans.Text = ans.Text & "恭喜你猜對了" & vbCrLf & "數字答案是" & secret & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
                 ' Clearing the secret forces a new round before the next guess is accepted.
-                numbe.Text = CStr(5)
+                numbe.Text = "5"
                 a2.Text = ""
                 a1.Text = ""
             Else
                 If CDbl(numbe.Text) = 0 Then
                     ans.Text = ans.Text & "喔喔！！" & vbCrLf & "都沒猜中！輸了喔！" & vbCrLf & "數字答案是" & secret & vbCrLf & "結束時間：" & CStr(TimeOfDay) & vbCrLf & "花費時間：" & CStr(DateDiff(DateInterval.Second, tima, TimeOfDay)) & "  秒"
-                    numbe.Text = CStr(5)
+                    numbe.Text = "5"
                     a2.Text = ""
                     a1.Text = ""
-                Else
-
                 End If
             End If
         End If
     End Sub
 
     Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
-        Dim j, k, z As Byte
+        Dim j As Byte
         Dim redraw As Byte = 1
-        Dim digits(0) As String
+        Dim digits(3) As String
         ' Redraws until all four digits differ.
         While (redraw = 1)
             Randomize()
             ' Rnd is in [0,1), so Fix yields 1000 to 9998: always four digits, never a leading
             ' zero.
             a1.Text = CStr(Fix((Rnd() * 8999) + 1000))
-            ReDim digits(3)
             For j = 0 To 3
                 digits(j) = Mid(a1.Text, j + 1, 1)
             Next
@@ -102,7 +97,7 @@ Partial Public Class Form1
             End If
         End While
         a2.Text = ""
-        numbe.Text = CStr(5)
+        numbe.Text = "5"
         ans.Text = "開始遊戲，現在時間：" & CStr(TimeOfDay) & vbCrLf
         ' Start time for the elapsed seconds reported on a win or a loss.
         tima = TimeOfDay
@@ -111,7 +106,7 @@ Partial Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         a1.Text = ""
         a2.Text = ""
-        numbe.Text = CStr(5)
+        numbe.Text = "5"
         ans.Text = ""
     End Sub
 
